@@ -4,14 +4,6 @@ Public Class ButtonXTests
         Return CType(button.BackgroundImage, Bitmap).GetPixel(1, 1)
     End Function
 
-    Private Shared Sub MoveMouse(where As Point, button As ButtonX.ButtonX, expected As Color)
-        Process.Start("xdotool", "mousemove " & where.X & " " & where.Y).WaitForExit()
-        Dim until As Date = Now.AddSeconds(5)
-        Do While Shade(button) <> expected AndAlso Now < until
-            Application.DoEvents()
-        Loop
-    End Sub
-
     <Fact>
     Sub MouseEnterAndLeaveSwapTheImages()
         Dim over As Color = Color.FromArgb(&H30, &H50, &H6F)
@@ -22,10 +14,10 @@ Public Class ButtonXTests
             form.Show()
             Application.DoEvents()
             Assert.Equal(over, Shade(button))
-            MoveMouse(button.PointToScreen(New Point(100, 25)), button, hover)
-            Assert.Equal(hover, Shade(button))
-            MoveMouse(New Point(0, 0), button, over)
-            Assert.Equal(over, Shade(button))
+            MoveMouse(button.PointToScreen(New Point(100, 25)))
+            Assert.True(WaitFor(Function() Shade(button) = hover))
+            MoveMouse(New Point(0, 0))
+            Assert.True(WaitFor(Function() Shade(button) = over))
         End Using
     End Sub
 End Class
