@@ -174,4 +174,51 @@ Public Class SecuritySystemTests
                          End Sub)
         Next
     End Sub
+
+    ''' <summary>Locks from the main window, as the user does.</summary>
+    Private Sub Lock(inside As Action(Of frmBlack))
+        forms.frmMain.Show()
+        Modal(AddressOf forms.frmMain.cmdBlocca.PerformClick, Sub() inside(forms.frmBlack))
+    End Sub
+
+    <Fact>
+    Sub LockShowsTheMessageFullScreen()
+        Saved("Italiano")
+        Messaggio = "Torno subito"
+        Lock(Sub(b)
+                 Assert.Equal(Screen.PrimaryScreen.Bounds.Size, b.Size)
+                 Assert.Equal(FormBorderStyle.None, b.FormBorderStyle)
+                 Assert.Equal(Color.Black, b.BackColor)
+                 Assert.Equal("Torno subito", b.lblMessaggio.Text)
+                 b.txtUser.Text = "anna"
+                 b.txtPass.Text = "pw"
+                 b.cmdSblocca.PerformClick()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub WrongPasswordWarnsAndStaysRightOneUnlocks()
+        Saved("Inglese")
+        Lock(Sub(b)
+                 b.txtUser.Text = "anna"
+                 b.txtPass.Text = "sbagliata"
+                 Assert.Equal("Attention", ClickClosingBox(b.cmdSblocca))
+                 Assert.True(b.Visible)
+                 b.txtPass.Text = "pw"
+                 b.cmdSblocca.PerformClick()
+                 Assert.False(b.Visible)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Sub RightUsbKeyUnlocksByItself()
+        Dim drive As String = NewDrive()
+        Saved("Italiano", drive, True)
+        Lock(Sub(b)
+                 IO.File.WriteAllText(drive & "screenunlocker.nlk", "anna:altra")
+                 Assert.False(WaitFor(Function() Not b.Visible, 2.5))
+                 IO.File.WriteAllText(drive & "screenunlocker.nlk", "anna:pw")
+                 Assert.True(WaitFor(Function() Not b.Visible))
+             End Sub)
+    End Sub
 End Class
