@@ -10,10 +10,8 @@ Public Class frmBlack
     Private Sub cmdSblocca_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSblocca.Click
         If txtUser.Text = My.Settings.Utente And txtPass.Text = My.Settings.Password Then
             Me.Close()
-        ElseIf My.Settings.Lingua = "Italiano" Then
-            MsgBox("Utente o password errati.", MsgBoxStyle.Exclamation, "Attenzione")
         Else
-            MsgBox("Wrong user or password.", MsgBoxStyle.Exclamation, "Attention")
+            MsgBox(Traduci(My.Settings.Lingua, "Utente o password errati.", "Wrong user or password."), MsgBoxStyle.Exclamation, Traduci(My.Settings.Lingua, "Attenzione", "Attention"))
         End If
     End Sub
 

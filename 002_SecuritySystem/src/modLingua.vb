@@ -3,7 +3,7 @@ Module modLingua
     'messaggio mostrato dalla schermata di blocco
     Public Messaggio As String
 
-    Private Function Traduci(ByVal lang As String, ByVal italiano As String, ByVal inglese As String) As String
+    Public Function Traduci(ByVal lang As String, ByVal italiano As String, ByVal inglese As String) As String
         If lang = "Italiano" Then
             Return italiano
         Else
