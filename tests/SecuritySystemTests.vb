@@ -96,6 +96,8 @@ Public Class SecuritySystemTests
                          s.txtCPass.Text = "altra"
                          Assert.Equal("Attention", ClickClosingBox(s.cmdSettingSave))
                          Assert.True(s.Visible)
+                         'the edits stay when the dialog is active again
+                         Assert.False(WaitFor(Function() s.txtUser.Text <> "bruno" Or s.txtPass.Text <> "una" Or s.txtCPass.Text <> "altra", 1))
                          s.cmdSettingExit.PerformClick()
                      End Sub)
         settings.Reload()

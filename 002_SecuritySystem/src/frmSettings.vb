@@ -52,7 +52,7 @@ Public Class frmSettings
         DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
-    Private Sub frmSettings_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmSettings_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         cmbLingua.Text = My.Settings.Lingua
         txtUser.Text = My.Settings.Utente
         txtCPass.Text = My.Settings.Password
