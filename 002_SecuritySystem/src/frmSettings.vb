@@ -105,9 +105,9 @@ Public Class frmSettings
         If My.Computer.FileSystem.FileExists(NomeFile) Then
             My.Computer.FileSystem.DeleteFile(NomeFile)
         End If
-        Dim sw As New System.IO.StreamWriter(NomeFile, False)
-        sw.Write(txtUser.Text & ":" & txtPass.Text)
-        sw.Close()
+        Using sw As New System.IO.StreamWriter(NomeFile, False)
+            sw.Write(txtUser.Text & ":" & txtPass.Text)
+        End Using
         MsgBox("Sblocco USB creato correttamente", MsgBoxStyle.Information, "Fatto")
         cmbUSB.Text = ""
     End Sub
