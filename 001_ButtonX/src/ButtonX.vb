@@ -21,8 +21,8 @@ Public Class ButtonX
     End Sub
 
     ''' <summary>
-    ''' button_over set here and in the constructor is the resting image; MouseEnter must swap back
-    ''' to it.
+    ''' button_over, set in the constructor and on MouseLeave, is the resting image; MouseEnter swaps
+    ''' to button_in until the mouse leaves.
     ''' </summary>
     Private Sub ButtonX_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter
         Me.BackgroundImage = My.Resources.button_in
