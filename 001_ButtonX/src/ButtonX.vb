@@ -1,10 +1,8 @@
-Imports System.Drawing.Imaging
-
 Public Class ButtonX
     Inherits Button
 
     Sub New()
-        Me.Size = New Point(200, 50)
+        Me.Size = New Size(200, 50)
         Me.FlatStyle = Windows.Forms.FlatStyle.Flat
         Me.BackgroundImage = My.Resources.button_over
         Me.BackgroundImageLayout = ImageLayout.Stretch
