@@ -66,7 +66,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub txtMess_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMess.TextChanged
-        lblChar.Text = 255 - Len(txtMess.Text)
+        lblChar.Text = txtMess.MaxLength - Len(txtMess.Text)
     End Sub
 
     Private Sub chkUSB_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkUSB.MouseEnter
